@@ -70,28 +70,28 @@ Public Class frmEventEdit
                 ' The list's DataSource and members are set before SelectedValue is bound, so the
                 ' event's stored id can be matched to a row.
                 .DataSource = dtClient
-                .DisplayMember = objClient.FieldName(EventManagementBizObjects.BizClient.FieldEnum.Forename)
-                .ValueMember = objClient.FieldName(EventManagementBizObjects.BizClient.FieldEnum.ClientId)
-                .DataBindings.Add("SelectedValue", objEvent.PrimaryTableObject, objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.ClientId))
+                .DisplayMember = objClient.FieldName(EventManagementBizObjects.BizClient.FieldEnum.vchFirstName)
+                .ValueMember = objClient.FieldName(EventManagementBizObjects.BizClient.FieldEnum.iClientId)
+                .DataBindings.Add("SelectedValue", objEvent.PrimaryTableObject, objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.iClientId))
             End With
-            txtEventName.DataBindings.Add("Text", objEvent.PrimaryTableObject, objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.Name))
+            txtEventName.DataBindings.Add("Text", objEvent.PrimaryTableObject, objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.vchEventDesc))
             Dim objEventType As New EventManagementBizObjects.bizEventType
             Dim dtEventType As DataTable = objEventType.GetList(True, False)
             With lstEventType
                 .DataSource = dtEventType
-                .DisplayMember = objEventType.FieldName(EventManagementBizObjects.bizEventType.FieldEnum.Description)
-                .ValueMember = objEventType.FieldName(EventManagementBizObjects.bizEventType.FieldEnum.EventTypeId)
-                .DataBindings.Add("SelectedValue", objEvent.PrimaryTableObject, objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.EventTypeId))
+                .DisplayMember = objEventType.FieldName(EventManagementBizObjects.bizEventType.FieldEnum.vchEventTypeDesc)
+                .ValueMember = objEventType.FieldName(EventManagementBizObjects.bizEventType.FieldEnum.iEventTypeId)
+                .DataBindings.Add("SelectedValue", objEvent.PrimaryTableObject, objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.iEventTypeId))
             End With
             Dim objLocation As New EventManagementBizObjects.BizLocation
             Dim dtLocation As DataTable = objLocation.GetList(True, False)
             With lstLocationName
                 .DataSource = dtLocation
-                .DisplayMember = objLocation.FieldName(EventManagementBizObjects.BizLocation.FieldEnum.Name)
-                .ValueMember = objLocation.FieldName(EventManagementBizObjects.BizLocation.FieldEnum.LocationId)
-                .DataBindings.Add("SelectedValue", objEvent.PrimaryTableObject, objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.LocationId))
+                .DisplayMember = objLocation.FieldName(EventManagementBizObjects.BizLocation.FieldEnum.vchLocationName)
+                .ValueMember = objLocation.FieldName(EventManagementBizObjects.BizLocation.FieldEnum.iLocationId)
+                .DataBindings.Add("SelectedValue", objEvent.PrimaryTableObject, objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.iLocationId))
             End With
-            dtEventDate.DataBindings.Add("Value", objEvent.PrimaryTableObject, objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.EventDate))
+            dtEventDate.DataBindings.Add("Value", objEvent.PrimaryTableObject, objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.dtEventDate))
 
         End If
     End Sub

@@ -124,8 +124,8 @@ Public Class frmEventSearch
                 dt = .GetList(True, False)
                 With lstClientName
                     .DataSource = dt
-                    .DisplayMember = oClientFromDB.FieldName(BizClient.FieldEnum.ClientName)
-                    .ValueMember = oClientFromDB.FieldName(BizClient.FieldEnum.ClientID)
+                    .DisplayMember = oClientFromDB.FieldName(BizClient.FieldEnum.vchClientName)
+                    .ValueMember = oClientFromDB.FieldName(BizClient.FieldEnum.iClientId)
                 End With
 
             End With
@@ -136,8 +136,8 @@ Public Class frmEventSearch
                 dt = .GetList(True, False)
                 With lstEventType
                     .DataSource = dt
-                    .DisplayMember = oEventTypeFromDB.FieldName(bizEventType.FieldEnum.EventTypeDesc)
-                    .ValueMember = oEventTypeFromDB.FieldName(bizEventType.FieldEnum.EventTypeID)
+                    .DisplayMember = oEventTypeFromDB.FieldName(bizEventType.FieldEnum.vchEventTypeDesc)
+                    .ValueMember = oEventTypeFromDB.FieldName(bizEventType.FieldEnum.iEventTypeId)
                 End With
             End With
 
@@ -147,8 +147,8 @@ Public Class frmEventSearch
                 dt = .GetList(True, False)
                 With lstLocationName
                     .DataSource = dt
-                    .DisplayMember = oLocationFromDB.FieldName(BizLocation.FieldEnum.LocationDesc)
-                    .ValueMember = oLocationFromDB.FieldName(BizLocation.FieldEnum.LocationID)
+                    .DisplayMember = oLocationFromDB.FieldName(BizLocation.FieldEnum.vchLocationName)
+                    .ValueMember = oLocationFromDB.FieldName(BizLocation.FieldEnum.iLocationId)
                 End With
             End With
 

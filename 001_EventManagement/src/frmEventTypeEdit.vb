@@ -46,7 +46,7 @@ Public Class frmEventTypeEdit
     Private Sub SetUpControls()
         ' Binds only once per form, since adding a second binding on the same Text property fails.
         If (bLoaded = False) Then
-            txtEventType.DataBindings.Add("Text", objEventType.PrimaryTableObject, objEventType.FieldName(bizEventType.FieldEnum.EventType))
+            txtEventType.DataBindings.Add("Text", objEventType.PrimaryTableObject, objEventType.FieldName(bizEventType.FieldEnum.vchEventTypeDesc))
         End If
     End Sub
 

@@ -51,22 +51,22 @@ Public Class frmGuestEdit
             Dim objEvents As DataTable = objEvent.GetList(False, False)
             With lstEventName
                 .DataSource = objEvents
-                .DisplayMember = objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.EventName)
-                .ValueMember = objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.Id)
-                .DataBindings.Add("SelectedValue", objGuest.PrimaryTableObject, objGuest.FieldName(EventManagementBizObjects.BizGuest.FieldEnum.EventId))
+                .DisplayMember = objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.vchEventDesc)
+                .ValueMember = objEvent.FieldName(EventManagementBizObjects.BizEvent.FieldEnum.iClientEventId)
+                .DataBindings.Add("SelectedValue", objGuest.PrimaryTableObject, objGuest.FieldName(EventManagementBizObjects.BizGuest.FieldEnum.iClientEventId))
                 ' The event comes from the caller and is shown but cannot be changed here.
                 .Enabled = False
             End With
-            txtFirstName.DataBindings.Add("Text", objGuest.PrimaryTableObject, objGuest.FieldName(EventManagementBizObjects.BizGuest.FieldEnum.FirstName))
-            txtLastName.DataBindings.Add("Text", objGuest.PrimaryTableObject, objGuest.FieldName(EventManagementBizObjects.BizGuest.FieldEnum.LastName))
-            txtEmailAddress.DataBindings.Add("Text", objGuest.PrimaryTableObject, objGuest.FieldName(EventManagementBizObjects.BizGuest.FieldEnum.EmailAddress))
+            txtFirstName.DataBindings.Add("Text", objGuest.PrimaryTableObject, objGuest.FieldName(EventManagementBizObjects.BizGuest.FieldEnum.vchFirstName))
+            txtLastName.DataBindings.Add("Text", objGuest.PrimaryTableObject, objGuest.FieldName(EventManagementBizObjects.BizGuest.FieldEnum.vchLastName))
+            txtEmailAddress.DataBindings.Add("Text", objGuest.PrimaryTableObject, objGuest.FieldName(EventManagementBizObjects.BizGuest.FieldEnum.vchEmailAddress))
             Dim objResponse As New EventManagementBizObjects.BizResponse
             Dim objResponses As DataTable = objResponse.GetList(True, False)
             With lstResponse
                 .DataSource = objResponses
-                .DisplayMember = objResponse.FieldName(EventManagementBizObjects.BizResponse.FieldEnum.ResponseDescription)
-                .ValueMember = objResponse.FieldName(EventManagementBizObjects.BizResponse.FieldEnum.Id)
-                .DataBindings.Add("SelectedValue", objGuest.PrimaryTableObject, objGuest.FieldName(EventManagementBizObjects.BizGuest.FieldEnum.ResponseId))
+                .DisplayMember = objResponse.FieldName(EventManagementBizObjects.BizResponse.FieldEnum.vchResponse)
+                .ValueMember = objResponse.FieldName(EventManagementBizObjects.BizResponse.FieldEnum.iResponseId)
+                .DataBindings.Add("SelectedValue", objGuest.PrimaryTableObject, objGuest.FieldName(EventManagementBizObjects.BizGuest.FieldEnum.iResponseId))
             End With
         End If
     End Sub

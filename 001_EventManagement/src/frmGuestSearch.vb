@@ -40,8 +40,8 @@ Public Class frmGuestSearch
             Dim dt As DataTable = objEvent.GetList(True, False)
             With lstEventName
                 .DataSource = dt
-                .DisplayMember = objEvent.FieldName(BizEvent.FieldEnum.EventName)
-                .ValueMember = objEvent.FieldName(BizEvent.FieldEnum.EventId)
+                .DisplayMember = objEvent.FieldName(BizEvent.FieldEnum.vchEventDesc)
+                .ValueMember = objEvent.FieldName(BizEvent.FieldEnum.iClientEventId)
                 If EventId > 0 Then
                     .SelectedValue = EventId
                     ' When opened for one event, the choice is locked and results load at once;
@@ -56,8 +56,8 @@ Public Class frmGuestSearch
             dt = objResponse.GetList(True, False)
             With lstResponse
                 .DataSource = dt
-                .DisplayMember = objResponse.FieldName(BizResponse.FieldEnum.Response)
-                .ValueMember = objResponse.FieldName(BizResponse.FieldEnum.ResponseId)
+                .DisplayMember = objResponse.FieldName(BizResponse.FieldEnum.vchResponse)
+                .ValueMember = objResponse.FieldName(BizResponse.FieldEnum.iResponseId)
             End With
         End If
     End Sub

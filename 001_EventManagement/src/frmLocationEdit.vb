@@ -37,7 +37,7 @@ Public Class frmLocationEdit
     End Sub
     Private Sub SetUpControls()
         If Not bLoaded Then
-            txtLocationName.DataBindings.Add("Text", objLocation.PrimaryTableObject, objLocation.FieldName(EventManagementBizObjects.BizLocation.FieldEnum.LocationName))
+            txtLocationName.DataBindings.Add("Text", objLocation.PrimaryTableObject, objLocation.FieldName(EventManagementBizObjects.BizLocation.FieldEnum.vchLocationName))
         End If
     End Sub
     ' Save the data on the screen

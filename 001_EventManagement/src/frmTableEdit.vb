@@ -175,11 +175,11 @@ Public Class frmTableEdit
         ' Populate lstEvents
         With lstEvents
             .DataSource = oEvent.GetList(False, False)
-            .DisplayMember = oEvent.FieldName(BizEvent.FieldEnum.Name)
-            .ValueMember = oEvent.FieldName(BizEvent.FieldEnum.EventId)
+            .DisplayMember = oEvent.FieldName(BizEvent.FieldEnum.vchEventDesc)
+            .ValueMember = oEvent.FieldName(BizEvent.FieldEnum.iClientEventId)
             ' The selected event is two-way bound to the table's EventId field, so choosing an
             ' event writes it to the record.
-            .DataBindings.Add("SelectedValue", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.EventId))
+            .DataBindings.Add("SelectedValue", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.iClientEventId))
         End With
 
         ' Do not allow an event to be changed if it exists already.
@@ -190,12 +190,12 @@ Public Class frmTableEdit
         End If
 
         ' Peforms data binds
-        txtTableNumber.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.TableNumber))
-        txtSeats.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.Seats))
+        txtTableNumber.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.vchTableDesc))
+        txtSeats.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.iNumSeats))
 
         ' Populate seats taken and available
-        lblSeatsTaken.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.SeatsTaken))
-        lblSeatsAvailable.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.SeatsAvailable))
+        lblSeatsTaken.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.iNumSeatTaken))
+        lblSeatsAvailable.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.iNumSeatsLeftatTable))
 
         ' Set add guest control state
         If Not objTable Is Nothing Then
@@ -257,8 +257,8 @@ Public Class frmTableEdit
         ' property throws.
         lblSeatsAvailable.DataBindings.Clear()
         ' Second, reload new data binds
-        lblSeatsTaken.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.SeatsTaken))
-        lblSeatsAvailable.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.SeatsAvailable))
+        lblSeatsTaken.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.iNumSeatTaken))
+        lblSeatsAvailable.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.iNumSeatsLeftatTable))
 
         ' populate guest table list.
         Dim dt_list As New DataTable
