@@ -198,7 +198,7 @@ WHERE (IFNULL(iClientEventId, 0) = 0 OR v.iClientEventId = iClientEventId)
   AND (IFNULL(iEventTypeId, 0) = 0 OR v.iEventTypeId = iEventTypeId)
   AND (IFNULL(iLocationId, 0) = 0 OR v.iLocationId = iLocationId)
   AND (IFNULL(vchEventDesc, '') = '' OR v.vchEventDesc LIKE CONCAT('%', vchEventDesc, '%'))
-  AND (IFNULL(dtEventDate, '1901-01-01') <= '1901-01-01' OR DATE(v.dtEventDate) = DATE(dtEventDate))
+  AND (dtEventDate IS NULL OR dtEventDate <= '1901-01-01' OR DATE(v.dtEventDate) = DATE(dtEventDate))
 ORDER BY v.dtEventDate //
 
 CREATE PROCEDURE ClientEventSearch(vchSearch VARCHAR(255))
