@@ -17,6 +17,8 @@ Public Class frmEventSearch
     Public Sub ShowForm(ClientId As Long)
         ' Kept for the New button and for double-click edits.
         nClientId = ClientId
+        ' The open-form key that frmMain.ShowEventSearch looks this window up by.
+        Tag = ClientId
 
         SetUpControls(ClientId)
 

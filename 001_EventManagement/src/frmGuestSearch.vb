@@ -6,6 +6,8 @@ Public Class frmGuestSearch
     Dim nEventId As Long = 0
     Public Sub showForm(ByVal EventId As Long)
         nEventId = EventId
+        ' The open-form key that frmMain.ShowGuestSearch looks this window up by.
+        Me.Tag = EventId
         SetUpControls(nEventId)
         ' SetUpControls must run before Show, because Show raises Activated, whose ShowAll reads
         ' both combo boxes; setting Bloaded afterwards keeps the lists from being rebound.
