@@ -160,7 +160,7 @@ Partial Class frmClientEdit
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoSize = True
-        Me.ClientSize = New System.Drawing.Size(360, 130)
+        Me.ClientSize = New System.Drawing.Size(450, 140)
         Me.Controls.Add(Me.tblMain)
         Me.Name = "frmClientEdit"
         Me.Text = "Client Edit"

@@ -110,7 +110,7 @@ Partial Class frmGuestTableEdit
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoSize = True
-        Me.ClientSize = New System.Drawing.Size(270, 70)
+        Me.ClientSize = New System.Drawing.Size(365, 80)
         Me.Controls.Add(Me.tblMain)
         Me.Name = "frmGuestTableEdit"
         Me.Text = "Guest Table Edit"
