@@ -1,0 +1,36 @@
+Imports EventManagement.My
+
+<Collection("Program")>
+Public Class LoginTests
+    Private ReadOnly oProgram As ProgramFixture
+
+    Public Sub New(Program As ProgramFixture)
+        oProgram = Program
+    End Sub
+
+    <Fact>
+    Public Sub LoginKeepsTheConfirmedValuesAndConnects()
+        Assert.Equal(ProgramFixture.Server, MySettings.Default.dbserver)
+        Assert.Equal("EventManagement", MySettings.Default.dbdatabase)
+        Assert.Equal(ProgramFixture.Username, MySettings.Default.dbusername)
+        Assert.Equal(ProgramFixture.Password, MySettings.Default.dbpassword)
+        Assert.True(oProgram.Main.Visible)
+        Assert.NotEmpty(New BizResponse().GetList(False, False).Rows)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordShowsTheServerMessageAndTheDialogStaysUntilCancel()
+        Dim oMessage As MessageCatcher = Nothing
+        Dim bStayed As Boolean
+        WhenShown(Of frmCPULogin)(
+            Sub(frmLogin)
+                oMessage = New MessageCatcher
+                frmLogin.AcceptButton.PerformClick()
+                bStayed = frmLogin.Visible
+                frmLogin.CancelButton.PerformClick()
+            End Sub)
+        Assert.False(New frmCPULogin().ShowForm(ProgramFixture.Server, "EventManagement", ProgramFixture.Username, "wrong"))
+        Assert.True(bStayed)
+        Assert.StartsWith("Access denied for user 'eventmgr'", oMessage.Text)
+    End Sub
+End Class
