@@ -108,7 +108,6 @@ Partial Class frmClientEdit
         'tblButtons
         '
         Me.tblButtons.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tblButtons.AutoSize = True
         Me.tblButtons.ColumnCount = 4
         Me.tblButtons.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.tblButtons.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
@@ -120,6 +119,7 @@ Partial Class frmClientEdit
         Me.tblButtons.Controls.Add(Me.btnEvents, 3, 0)
         Me.tblButtons.Name = "tblButtons"
         Me.tblButtons.RowCount = 1
+        Me.tblButtons.Size = New System.Drawing.Size(330, 30)
         Me.tblButtons.RowStyles.Add(New System.Windows.Forms.RowStyle())
         Me.tblButtons.TabIndex = 6
         '

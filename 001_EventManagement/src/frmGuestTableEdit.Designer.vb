@@ -68,7 +68,6 @@ Partial Class frmGuestTableEdit
         'tblButtons
         '
         Me.tblButtons.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.tblButtons.AutoSize = True
         Me.tblButtons.ColumnCount = 3
         Me.tblButtons.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.tblButtons.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
@@ -78,6 +77,7 @@ Partial Class frmGuestTableEdit
         Me.tblButtons.Controls.Add(Me.btnCancel, 2, 0)
         Me.tblButtons.Name = "tblButtons"
         Me.tblButtons.RowCount = 1
+        Me.tblButtons.Size = New System.Drawing.Size(249, 30)
         Me.tblButtons.RowStyles.Add(New System.Windows.Forms.RowStyle())
         Me.tblButtons.TabIndex = 2
         '
