@@ -33,4 +33,15 @@ Public Class LoginTests
         Assert.True(bStayed)
         Assert.StartsWith("Access denied for user 'eventmgr'", oMessage.Text)
     End Sub
+
+    <Fact>
+    Public Sub SavedSettingsKeepTheConfirmedValuesAndTheLiveDefaults()
+        Dim oSettings As New MySettings
+        oSettings.dbserver = ProgramFixture.Server
+        oSettings.Save()
+        Dim oNextStart As New MySettings
+        Assert.Equal(ProgramFixture.Server, oNextStart.dbserver)
+        Assert.Equal({"eventdbhost.example,1433", "EventManagement", "YOUR_DB_USERNAME", "YOUR_DB_PASSWORD"},
+                     {oNextStart.dbserverlive, oNextStart.dbdatabaselive, oNextStart.dbusernamelive, oNextStart.dbpasswordlive})
+    End Sub
 End Class
