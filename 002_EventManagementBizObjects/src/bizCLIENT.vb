@@ -22,9 +22,6 @@ Public Class BizClient
         End Using
     End Function
     Public Function Search(ByVal AllFields As String) As DataTable
-        Using oCmd As SqlCommand = mdUtility.GetSQLCommand("ClientSearch")
-            oCmd.Parameters.AddWithValue("@vchSearch", AllFields)
-            Return mdUtility.ExecuteSQL(oCmd)
-        End Using
+        Return SearchAllFields(AllFields)
     End Function
 End Class

@@ -49,10 +49,7 @@ Public Class BizEvent
         End Using
     End Function
     Public Function Search(ByVal AllFields As String) As DataTable
-        Using oCmd As SqlCommand = mdUtility.GetSQLCommand("ClientEventSearch")
-            oCmd.Parameters.AddWithValue("@vchSearch", AllFields)
-            Return mdUtility.ExecuteSQL(oCmd)
-        End Using
+        Return SearchAllFields(AllFields)
     End Function
     Public Function ListofEvents() As List(Of BizEvent)
         Dim oList As New List(Of BizEvent)

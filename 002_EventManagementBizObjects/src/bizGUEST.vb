@@ -34,9 +34,6 @@ Public Class BizGuest
         End Using
     End Function
     Public Function Search(ByVal AllFields As String) As DataTable
-        Using oCmd As SqlCommand = mdUtility.GetSQLCommand("GuestSearch")
-            oCmd.Parameters.AddWithValue("@vchSearch", AllFields)
-            Return mdUtility.ExecuteSQL(oCmd)
-        End Using
+        Return SearchAllFields(AllFields)
     End Function
 End Class

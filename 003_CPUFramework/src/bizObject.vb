@@ -96,6 +96,15 @@ Public MustInherit Class bizObject(Of T)
         Return AddListRows(ExecuteSQL(GetSQLCommand(sTableName & "Get")), IncludeBlank, IncludeAll)
     End Function
 
+    ''' <summary>
+    ''' The rows of <Table>Search where any field holds the text.
+    ''' </summary>
+    Protected Function SearchAllFields(AllFields As String) As DataTable
+        Dim cmd As SqlCommand = GetSQLCommand(sTableName & "Search")
+        cmd.Parameters.AddWithValue("@vchSearch", AllFields)
+        Return ExecuteSQL(cmd)
+    End Function
+
     Protected Function AddListRows(dt As DataTable, IncludeBlank As Boolean, IncludeAll As Boolean) As DataTable
         If IncludeBlank Or IncludeAll Then
             Dim dr As DataRow = dt.NewRow()
