@@ -58,6 +58,7 @@ Partial Class frmClientEdit
         Me.tblMain.RowStyles.Add(New System.Windows.Forms.RowStyle())
         Me.tblMain.RowStyles.Add(New System.Windows.Forms.RowStyle())
         Me.tblMain.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.tblMain.Size = New System.Drawing.Size(450, 130)
         Me.tblMain.TabIndex = 0
         '
         'lblFirstNameCaption
@@ -108,6 +109,7 @@ Partial Class frmClientEdit
         'tblButtons
         '
         Me.tblButtons.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.tblButtons.AutoSize = True
         Me.tblButtons.ColumnCount = 4
         Me.tblButtons.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.tblButtons.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
@@ -119,7 +121,6 @@ Partial Class frmClientEdit
         Me.tblButtons.Controls.Add(Me.btnEvents, 3, 0)
         Me.tblButtons.Name = "tblButtons"
         Me.tblButtons.RowCount = 1
-        Me.tblButtons.Size = New System.Drawing.Size(330, 30)
         Me.tblButtons.RowStyles.Add(New System.Windows.Forms.RowStyle())
         Me.tblButtons.TabIndex = 6
         '
@@ -160,7 +161,7 @@ Partial Class frmClientEdit
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoSize = True
-        Me.ClientSize = New System.Drawing.Size(450, 140)
+        Me.ClientSize = New System.Drawing.Size(450, 130)
         Me.Controls.Add(Me.tblMain)
         Me.Name = "frmClientEdit"
         Me.Text = "Client Edit"

@@ -47,6 +47,7 @@ Partial Class frmGuestTableEdit
         Me.tblMain.RowCount = 2
         Me.tblMain.RowStyles.Add(New System.Windows.Forms.RowStyle())
         Me.tblMain.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.tblMain.Size = New System.Drawing.Size(270, 70)
         Me.tblMain.TabIndex = 0
         '
         'lblGuestCaption
@@ -68,6 +69,7 @@ Partial Class frmGuestTableEdit
         'tblButtons
         '
         Me.tblButtons.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.tblButtons.AutoSize = True
         Me.tblButtons.ColumnCount = 3
         Me.tblButtons.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.tblButtons.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
@@ -77,7 +79,6 @@ Partial Class frmGuestTableEdit
         Me.tblButtons.Controls.Add(Me.btnCancel, 2, 0)
         Me.tblButtons.Name = "tblButtons"
         Me.tblButtons.RowCount = 1
-        Me.tblButtons.Size = New System.Drawing.Size(249, 30)
         Me.tblButtons.RowStyles.Add(New System.Windows.Forms.RowStyle())
         Me.tblButtons.TabIndex = 2
         '
@@ -110,7 +111,7 @@ Partial Class frmGuestTableEdit
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoSize = True
-        Me.ClientSize = New System.Drawing.Size(365, 80)
+        Me.ClientSize = New System.Drawing.Size(270, 70)
         Me.Controls.Add(Me.tblMain)
         Me.Name = "frmGuestTableEdit"
         Me.Text = "Guest Table Edit"
