@@ -7,7 +7,6 @@ Imports MySqlConnector
 
 Friend Class TdsSession
     ' Message types
-    Private Const SQL_BATCH As Byte = &H1
     Private Const RPC As Byte = &H3
     Private Const TABULAR_RESULT As Byte = &H4
     Private Const ATTENTION As Byte = &H6
