@@ -47,7 +47,7 @@ Partial Class frmGuestTableEdit
         Me.tblMain.RowCount = 2
         Me.tblMain.RowStyles.Add(New System.Windows.Forms.RowStyle())
         Me.tblMain.RowStyles.Add(New System.Windows.Forms.RowStyle())
-        Me.tblMain.Size = New System.Drawing.Size(270, 70)
+        Me.tblMain.Size = New System.Drawing.Size(290, 70)
         Me.tblMain.TabIndex = 0
         '
         'lblGuestCaption
@@ -111,7 +111,7 @@ Partial Class frmGuestTableEdit
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AutoSize = True
-        Me.ClientSize = New System.Drawing.Size(270, 70)
+        Me.ClientSize = New System.Drawing.Size(290, 70)
         Me.Controls.Add(Me.tblMain)
         Me.Name = "frmGuestTableEdit"
         Me.Text = "Guest Table Edit"
