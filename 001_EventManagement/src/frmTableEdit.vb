@@ -244,8 +244,9 @@ Public Class frmTableEdit
         '
         ' Returns:
 
-        ' Update event data and update the data on the screen with new numbers
-        If bReload Then
+        ' Update event data and update the data on the screen with new numbers. A new table (id 0)
+        ' has no saved record yet, so it is not reloaded and its unsaved entries stay.
+        If bReload AndAlso nTableId > 0 Then
             objTable.Load(nTableId)
         End If
 

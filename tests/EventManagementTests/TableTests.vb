@@ -38,6 +38,8 @@ Public Class TableTests
         Dim frm As frmTableEdit = OpenForm(Of frmTableEdit)()
         frm.txtTableNumber.Text = "12"
         frm.txtSeats.Text = "1"
+        ClickAfterEdit(frm.btnRefresh)
+        Assert.Equal({"12", "1"}, {frm.txtTableNumber.Text, frm.txtSeats.Text})
         ClickAfterEdit(frm.btnSave)
         Assert.True(frm.IsDisposed)
         Dim oTable As BizTable = New BizTable().ListofTables(nEventId).Single()
