@@ -33,7 +33,7 @@ mariadb -e "CREATE DATABASE IF NOT EXISTS $db;
     GRANT ALL ON $db.* TO '$db_user'@'localhost';
     GRANT ALL ON $db.* TO '$db_user'@'127.0.0.1';"
 if [ "$(mariadb -N -e "SELECT COUNT(*) FROM information_schema.TABLES WHERE TABLE_SCHEMA = '$db'")" = 0 ]; then
-    mariadb "$db" < 004_EventManagementDatabase/EventManagement.sql
+    mariadb "$db" < EventManagementDatabase/EventManagement.sql
 fi
 
 dotnet build EventManagement.slnx
@@ -47,7 +47,7 @@ fi
 if [ "$mode" = test ]; then
     xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test tests/EventManagementTests --no-build
 else
-    cd 001_EventManagement/src/bin/Debug/net48
+    cd EventManagement/bin/Debug/net48
     if [ -n "${DISPLAY:-}" ]; then
         mono EventManagement.exe
     else
