@@ -164,9 +164,6 @@ Public Class frmTableEdit
         '
         ' Returns:
 
-        ' Declaration Section
-        Dim dt_list As DataTable
-
         ' Do nothing if form is already loaded and selects already set up
         If bLoaded = True Then Exit Sub
 
@@ -208,7 +205,6 @@ Public Class frmTableEdit
         End If
 
         ' Populate gLstGuestTable
-        dt_list = New DataTable
         gLstGuestTable.DataSource = objGuestTable.Search(nTableId)
         FormatGrid(gLstGuestTable)
     End Sub
@@ -262,7 +258,6 @@ Public Class frmTableEdit
         lblSeatsAvailable.DataBindings.Add("Text", objTable.PrimaryTableObject, objTable.FieldName(BizTable.fieldEnum.iNumSeatsLeftatTable))
 
         ' populate guest table list.
-        Dim dt_list As New DataTable
         gLstGuestTable.DataSource = objGuestTable.Search(nTableId)
         FormatGrid(gLstGuestTable)
 
