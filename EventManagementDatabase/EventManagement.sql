@@ -296,12 +296,12 @@ END //
 CREATE PROCEDURE TableConfigDelete(iTableConfigId BIGINT)
 DELETE FROM TableConfig WHERE TableConfig.iTableConfigId = iTableConfigId //
 
--- GuestTable: a guest seated at a table.
+-- GuestTable: a guest seated at a table. A table id of 0 is a new table, which has no guests yet.
 
 CREATE PROCEDURE GuestTableGet(iGuestTableId BIGINT, iTableConfigId BIGINT, iGuestId BIGINT)
 SELECT v.* FROM vwGuestTable v
 WHERE (IFNULL(iGuestTableId, 0) = 0 OR v.iGuestTableId = iGuestTableId)
-  AND (IFNULL(iTableConfigId, 0) = 0 OR v.iTableConfigId = iTableConfigId)
+  AND (iTableConfigId IS NULL OR v.iTableConfigId = iTableConfigId)
   AND (IFNULL(iGuestId, 0) = 0 OR v.iGuestId = iGuestId)
 ORDER BY v.vchLastName, v.vchFirstName //
 

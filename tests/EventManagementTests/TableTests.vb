@@ -18,7 +18,10 @@ Public Class TableTests
     Public Sub ListShowsTheEventsTablesAddsAndOpens()
         Dim nEventId As Long = GuestTests.NewEvent()
         Dim nTableId As Long = SaveNew(New BizTable, "iClientEventId", nEventId, "vchTableDesc", "1", "iNumSeats", 8)
-        SaveNew(New BizTable, "iClientEventId", GuestTests.NewEvent(), "vchTableDesc", "1", "iNumSeats", 8)
+        Dim nOtherEventId As Long = GuestTests.NewEvent()
+        Dim nOtherTableId As Long = SaveNew(New BizTable, "iClientEventId", nOtherEventId, "vchTableDesc", "1", "iNumSeats", 8)
+        Dim nGuestId As Long = SaveNew(New BizGuest, "iClientEventId", nOtherEventId, "vchFirstName", "Jo", "vchLastName", Unique("Other"))
+        SaveNew(New bizGuestTable, "iTableConfigId", nOtherTableId, "iGuestId", nGuestId)
         Dim frm As frmTables = OpenTables(nEventId)
         Assert.Equal({nTableId}, KeysOf(frm.gLstTables, "iTableConfigId"))
         Assert.Equal("Num Seats Leftat Table", frm.gLstTables.Columns("iNumSeatsLeftatTable").HeaderText)
@@ -29,6 +32,7 @@ Public Class TableTests
         Dim frmEdit As frmTableEdit = OpenForm(Of frmTableEdit)()
         Assert.Equal(0L, CLng(frmEdit.Tag))
         Assert.Equal(nEventId, CLng(frmEdit.lstEvents.SelectedValue))
+        Assert.Empty(KeysOf(frmEdit.gLstGuestTable, "iGuestId"))
     End Sub
 
     <Fact>
